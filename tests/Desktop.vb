@@ -16,7 +16,7 @@ Module Desktop
     End Function
 
     Sub PutEditor(folder As String)
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "poseidon.exe"), Path.Combine(folder, "poseidon.exe"))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "poseidon.exe"), Path.Combine(folder, "poseidon.exe"), True)
     End Sub
 
     Function Start(program As String, workingFolder As String, Optional registry As String = Nothing) As Process

@@ -58,7 +58,7 @@ Public Class FileAssocTests
         AssertAssociated(Extensions)
 
         Directory.Delete(registry, True)
-        program = StartTool(False)
+        program = StartTool(True)
         Click("Select All")
         Click("Deselect All")
         WaitWindow("Select All")

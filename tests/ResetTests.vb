@@ -13,7 +13,7 @@ Public Class ResetTests
         If withEditor Then PutEditor(folder)
         For Each subfolder In {"data/Settings/user", "data/Installed Packages/package", "data/Other"}
             Directory.CreateDirectory(Path.Combine(folder, subfolder))
-            File.WriteAllText(Path.Combine(folder, subfolder, "file.txt"), "kept?")
+            File.WriteAllText(Path.Combine(folder, subfolder, "file.txt"), "kept")
         Next
         Return folder
     End Function
