@@ -42,7 +42,7 @@ Public Class FileAssocTests
         Press("Success", "Return")
         Ended(program)
 
-        Assert.Equal(editor & "\poseidon.exe ""%l"" ", ClassesRootValue("BIStudio Script\shell\open\command"))
+        Assert.Equal("""" & editor & "\poseidon.exe"" ""%l"" ", ClassesRootValue("BIStudio Script\shell\open\command"))
         AssertAssociated(".sqm", ".sqs", ".ext", ".cpp", ".hpp", ".h", ".cfg", ".xml", ".rpt")
     End Sub
 

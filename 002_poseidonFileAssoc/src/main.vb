@@ -85,19 +85,26 @@ Public Class main
         ' CheckState.Checked; indeterminate boxes are skipped. Text is used as the key name, so it
         ' must be the extension with its dot, e.g. ".sqf".
         If fileType.checkState = 1 Then
-            My.Computer.Registry.ClassesRoot.CreateSubKey(fileType.Text).SetValue("", "BIStudio Script", RegistryValueKind.String)
+            Using key = My.Computer.Registry.ClassesRoot.CreateSubKey(fileType.Text)
+                key.SetValue("", "BIStudio Script", RegistryValueKind.String)
+            End Using
         End If
     End Sub
 
     Private Sub btn_validate_Click(sender As Object, e As EventArgs) Handles btn_validate.Click
 
-        If My.Computer.Registry.ClassesRoot.OpenSubKey("Arma File", True) Is Nothing Then
-        Else
-        End If
+        Using armaFile = My.Computer.Registry.ClassesRoot.OpenSubKey("Arma File", True)
+            If armaFile Is Nothing Then
+            Else
+            End If
+        End Using
 
         ' Extension keys point at this ProgID by name, so this string must match the one written
-        ' in assocFileType. %l is replaced with the path of the opened file.
-        My.Computer.Registry.ClassesRoot.CreateSubKey("BIStudio Script\shell\open\command").SetValue("", poseidonExePath & " ""%l"" ", RegistryValueKind.String)
+        ' in assocFileType. %l is replaced with the path of the opened file; both paths are quoted,
+        ' as either may hold spaces.
+        Using command = My.Computer.Registry.ClassesRoot.CreateSubKey("BIStudio Script\shell\open\command")
+            command.SetValue("", """" & poseidonExePath & """ ""%l"" ", RegistryValueKind.String)
+        End Using
 
         ' sqm
         assocFileType(sqm)
