@@ -81,10 +81,10 @@ Public Class main
     End Sub
 
     Private Sub assocFileType(ByVal fileType As Object)
-        ' Late-bound call, so any control with CheckState and Text is accepted. 1 is
-        ' CheckState.Checked; indeterminate boxes are skipped. Text is used as the key name, so it
+        ' Late-bound call, so any control with CheckState and Text is accepted.
+        ' Indeterminate boxes are skipped. Text is used as the key name, so it
         ' must be the extension with its dot, e.g. ".sqf".
-        If fileType.checkState = 1 Then
+        If fileType.CheckState = CheckState.Checked Then
             Using key = My.Computer.Registry.ClassesRoot.CreateSubKey(fileType.Text)
                 key.SetValue("", "BIStudio Script", RegistryValueKind.String)
             End Using
